@@ -1,0 +1,26 @@
+Namespace My.Resources
+
+    'Strongly typed access to the images in Resources.resx.
+    <Global.Microsoft.VisualBasic.HideModuleName()> _
+    Friend Module Resources
+
+        Private resourceMan As Global.System.Resources.ResourceManager
+
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If resourceMan Is Nothing Then
+                    resourceMan = New Global.System.Resources.ResourceManager("SunPosition.Resources", GetType(Resources).Assembly)
+                End If
+                Return resourceMan
+            End Get
+        End Property
+
+        Friend ReadOnly Property prinolix1() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("prinolix1"), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+    End Module
+
+End Namespace
