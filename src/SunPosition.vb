@@ -1,6 +1,4 @@
 Imports System.Math
-Imports System.Convert
-Imports SunPosition.positions
 Public Class SunPosition
 
     'Catalog of Data Definitions: SunAngle (with Beginning at 0 Azz
